@@ -60,6 +60,14 @@ Module Ui
         Return f.Controls.Find(name, True)(0)
     End Function
 
+    ' Closes every form a test left open.
+    Public Sub closeall()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Close()
+        Next
+        pump(50)
+    End Sub
+
     ' A mouse click on a list's selected item, as the form sees it.
     Public Sub click(ByVal c As Control)
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
