@@ -1,21 +1,13 @@
 Imports WindowsApplication1
 
 Public Class Form1Tests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        closeall()
-    End Sub
+    Inherits UiTest
 
     Private Function shown(Optional ByVal pcname As String = Nothing) As Form1
         Dim f As New Form1 With {.pcname = pcname}
         f.Show()
         pump()
         Return f
-    End Function
-
-    Private Function items(ByVal f As Form, ByVal name As String) As List(Of String)
-        Return CType(ctl(f, name), ListBox).Items.Cast(Of Object).Select(Function(o) CStr(o)).ToList()
     End Function
 
     <Fact>

@@ -68,8 +68,21 @@ Module Ui
         pump(50)
     End Sub
 
+    Public Function items(ByVal f As Form, ByVal name As String) As List(Of String)
+        Return CType(ctl(f, name), ListBox).Items.Cast(Of Object).Select(Function(o) CStr(o)).ToList()
+    End Function
+
     ' A mouse click on a list's selected item, as the form sees it.
     Public Sub click(ByVal c As Control)
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 End Module
+
+' A test class that shows forms: whatever it leaves open is closed after each test.
+Public MustInherit Class UiTest
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        closeall()
+    End Sub
+End Class
