@@ -64,6 +64,7 @@ Public Class Form2
         Dim fidn As String
         ListBox1.Items.Clear()
 
+        filwrk.arcstclr()
         filwrk.opncom()
         For Each fidn In filwrk.firstcom
             ListBox1.Items.Add(fidn)

@@ -72,6 +72,12 @@ Module Ui
         Return CType(ctl(f, name), ListBox).Items.Cast(Of Object).Select(Function(o) CStr(o)).ToList()
     End Function
 
+    ' A key typed into a control, as the window system hands it on.
+    Public Sub key(ByVal c As Control, ByVal ch As Char)
+        Dim m As Message = Message.Create(c.Handle, &H102, New IntPtr(AscW(ch)), IntPtr.Zero)
+        GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {m})
+    End Sub
+
     ' A mouse click on a list's selected item, as the form sees it.
     Public Sub click(ByVal c As Control)
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
