@@ -6,7 +6,7 @@ Module Ui
     ' The 12 cells that doexcel.shopn reads, in its order.
     Public ReadOnly cells As String() = {"4k", "6k", "8k", "4ck", "6ck", "8CC", "4db", "6db", "8db", "4dy", "6dy", "8dy"}
 
-    ' Titles of the message boxes that were shown (and closed) while pump ran.
+    ' Titles of the message boxes that were shown (and closed) while run ran.
     Public boxes As New List(Of String)
 
     ' Writes an .xls whose 12 cells hold v & "1" to v & "12" (all empty when v is empty).
@@ -30,7 +30,7 @@ Module Ui
         Return d
     End Function
 
-    ' Lets the forms handle what is queued for them, closing every message box on the way.
+    ' Lets the forms handle what is queued for them.
     Public Sub pump(Optional ByVal ms As Integer = 300)
         Dim until As Date = Now.AddMilliseconds(ms)
         While Now < until
