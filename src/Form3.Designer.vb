@@ -41,7 +41,7 @@ Partial Class Form3
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.White
-        Me.ClientSize = New System.Drawing.Size(348, 0)
+        Me.ClientSize = New System.Drawing.Size(348, 76)
         Me.Controls.Add(Me.Label1)
         Me.Name = "Form3"
         Me.Text = "ファイルロード"
