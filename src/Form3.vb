@@ -47,7 +47,7 @@ Public Class Form3
 
         ' Both calls finish before Form1 is shown.
         filwrk.opncom()
-        filwrk.aiixls()
+        filwrk.allxls()
 
         wform1.Show()
         Me.Close()

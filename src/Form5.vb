@@ -9,6 +9,6 @@ Public Class Form5
     End Sub
 
     Private Sub ListBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.Click
-        filwrk.lisrpro = CType(ListBox1.SelectedItem, String)
+        filwrk.listpro = CType(ListBox1.SelectedItem, String)
     End Sub
 End Class

@@ -17,7 +17,7 @@ Public Class Form1Tests
             xls(dir & "/" & n & ".xls")
         Next
         Dim filwrk As New dofile With {.dirnme = dir}
-        filwrk.aiixls()
+        filwrk.allxls()
         Dim f As Form1 = shown()
         ctl(f, "TextBox1").Text = "findab"
         Dim names As List(Of String) = items(f, "ListBox1")

@@ -12,7 +12,7 @@ Public Class Form4Tests
             IO.File.SetLastWriteTime(dir & "/" & m.Key & ".xls", m.Value)
         Next
         Dim filwrk As New dofile With {.dirnme = dir}
-        filwrk.aiixls()
+        filwrk.allxls()
         Dim f As New Form4()
         f.Show()
         CType(ctl(f, "DateTimePicker1"), DateTimePicker).Value = #5/1/2001#
