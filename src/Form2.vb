@@ -7,7 +7,7 @@ Public Class Form2
     Public arlbl As New List(Of Label)
 
     Dim selectfle As String
-    Private Sub fo2() Handles Me.Shown
+    Private Sub Form2_Shown() Handles Me.Shown
       
       
         Dim a As Integer = 0

@@ -13,7 +13,7 @@ Public Class Form3
     ''' e.g. C:\現品票\source. SPC02 and SPC03 use the share on SPC01, and only SPC01 sets pcname. Any
     ''' other name leaves every path unset.
     ''' </summary>
-    Private Sub f3() Handles Me.Shown
+    Private Sub Form3_Shown() Handles Me.Shown
         Dim wform1 As New Form1()
         Dim filwrk As New dofile()
         Dim xl As New doexcel()

@@ -2,7 +2,7 @@ Public Class Form5
 
     Public filwrk As New dofile()
 
-    Private Sub fo5() Handles Me.Shown
+    Private Sub Form5_Shown() Handles Me.Shown
         For Each fl As String In filwrk.combx
             ListBox1.Items.Add(fl)
         Next
