@@ -2,7 +2,7 @@ Public Class Form3
     Const FILE_SPC01 As String = "C:\Users\Public\Pictures\現品票"
     Const FILE_ETCT As String = "\\SPC01\Users\Public\Pictures\現品票"
     Const FILE_STAFF As String = "C:\現品票"
-    Const SOUOS_XL As String = "\source"
+    Const SOURCE_XL As String = "\source"
 
     Const SPC01 As String = "SPC01"
     Const SPC02 As String = "SPC02"
@@ -23,24 +23,24 @@ Public Class Form3
         If Sname = SPC01 Then
             wform1.dirpas = FILE_SPC01
             filwrk.dirnme = FILE_SPC01
-            filwrk.soursdir = FILE_SPC01 & SOUOS_XL
-            xl.dirpas = FILE_SPC01 & SOUOS_XL
+            filwrk.soursdir = FILE_SPC01 & SOURCE_XL
+            xl.dirpas = FILE_SPC01 & SOURCE_XL
             wform1.pcname = Sname
         ElseIf Sname = SPC02 Then
             wform1.dirpas = FILE_ETCT
             filwrk.dirnme = FILE_ETCT
-            filwrk.soursdir = FILE_ETCT & SOUOS_XL
-            xl.dirpas = FILE_ETCT & SOUOS_XL
+            filwrk.soursdir = FILE_ETCT & SOURCE_XL
+            xl.dirpas = FILE_ETCT & SOURCE_XL
         ElseIf Sname = SPC03 Then
             wform1.dirpas = FILE_ETCT
             filwrk.dirnme = FILE_ETCT
-            filwrk.soursdir = FILE_ETCT & SOUOS_XL
-            xl.dirpas = FILE_ETCT & SOUOS_XL
+            filwrk.soursdir = FILE_ETCT & SOURCE_XL
+            xl.dirpas = FILE_ETCT & SOURCE_XL
         ElseIf Sname = STAFFPC Then
             wform1.dirpas = FILE_STAFF
             filwrk.dirnme = FILE_STAFF
-            filwrk.soursdir = FILE_STAFF & SOUOS_XL
-            xl.dirpas = FILE_STAFF & SOUOS_XL
+            filwrk.soursdir = FILE_STAFF & SOURCE_XL
+            xl.dirpas = FILE_STAFF & SOURCE_XL
 
         End If
 
