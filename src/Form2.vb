@@ -73,7 +73,6 @@ Public Class Form2
     End Sub
 
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
-        Dim fnme As String
         If artxtbx(0).Text = "" Then
             MsgBox("ファイル名を入力してください。")
             Return
@@ -85,32 +84,21 @@ Public Class Form2
             Return
         End If
 
-        Dim pys As Control
-
         ' All 13 values, file name first, go to txtlst uppercased and in index order before shsave
         ' writes them.
-        For Each pys In artxtbx
-            fnme = CType(pys, TextBox).Text
-            xl.txtlst(UCase(fnme))
+        For Each txtbx As TextBox In artxtbx
+            xl.txtlst(UCase(txtbx.Text))
         Next
         xl.shsave()
 
         ListBox1.Items.Clear()
-        Dim fxml As String
-
-        fxml = UCase(artxtbx(0).Text)
-        filwrk.custom = fxml
+        filwrk.custom = UCase(artxtbx(0).Text)
         For Each fl As String In filwrk.combx
             ListBox1.Items.Add(fl)
         Next
 
 
     End Sub
-
-    Private Sub Form2_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Dim f1 As New Form1()
-    End Sub
-
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim fn As String
@@ -124,8 +112,8 @@ Public Class Form2
             ListBox1.Items.Add(fnme)
         Next
 
-        For Each pys In artxtbx
-            CType(pys, TextBox).Text = ""
+        For Each txtbx In artxtbx
+            txtbx.Text = ""
         Next
 
 
